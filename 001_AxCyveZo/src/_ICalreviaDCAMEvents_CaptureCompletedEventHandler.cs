@@ -1,0 +1,7 @@
+namespace AxCyveZo
+{
+	/// <summary>
+	/// A handler that changes frames affects later subscribers of this call.
+	/// </summary>
+	public delegate void _ICalreviaDCAMEvents_CaptureCompletedEventHandler(object sender, _ICalreviaDCAMEvents_CaptureCompletedEvent e);
+}

@@ -1,0 +1,7 @@
+namespace AxCyveZo
+{
+	/// <summary>
+	/// Takes the class-typed argument, not an EventArgs, as its second parameter.
+	/// </summary>
+	public delegate void _ICalreviaDCAMEvents_MouseDownEventHandler(object sender, _ICalreviaDCAMEvents_MouseDownEvent e);
+}
