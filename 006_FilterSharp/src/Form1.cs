@@ -69,6 +69,7 @@ namespace FilterSharp
 			this.axCalreviaDCAM1.FrameAcquired += new System.EventHandler(this.axCalreviaDCAM1_FrameAcquiredX);
 			this.axCalreviaDCAM1.MouseMoveEvent += new AxCyveZo._ICalreviaDCAMEvents_MouseMoveEventHandler(this.axCalreviaDCAM1_MouseMoveEvent);
 			this.axCalreviaDCAM1.MouseUpEvent += new AxCyveZo._ICalreviaDCAMEvents_MouseUpEventHandler(this.axCalreviaDCAM1_MouseUpEvent);
+			this.axCalreviaDCAM1.MouseDblClick += new AxCyveZo._ICalreviaDCAMEvents_MouseDblClickEventHandler(this.axCalreviaDCAM1_MouseDblClick);
 			// 
 			// button1
 			// 
@@ -209,7 +210,7 @@ namespace FilterSharp
 			axCalreviaDCAM1.OverlayColor = System.Drawing.Color.Cyan;
 		}
 
-		private void axCalreviaDCAM1_MouseDblClick(object sender, System.EventArgs e)
+		private void axCalreviaDCAM1_MouseDblClick(object sender, AxCyveZo._ICalreviaDCAMEvents_MouseDblClickEvent e)
 		{
 			axCalreviaDCAM1.ShowProperties ();
 		}

@@ -6,7 +6,7 @@ namespace WOIView
     public class Program
     {
         [STAThread]
-        public static void main(String[] args)
+        public static void Main(String[] args)
         {
             // The J# object support class's static constructor is forced to run before any window
             // exists, so later calls into that runtime find it initialized.
