@@ -29,10 +29,5 @@ namespace AxMSFlexGridLib
             while (RowCount <= row) Rows.Add();
             this[col, row].Value = text;
         }
-
-        public string get_TextMatrix(int row, int col)
-        {
-            return row < RowCount && col < ColumnCount ? (string)this[col, row].Value : "";
-        }
     }
 }
