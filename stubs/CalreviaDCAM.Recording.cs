@@ -279,7 +279,7 @@ namespace CyveZo
             {
                 lastRecorded = frame.Timestamp;
                 recorder.Add(frame);
-                int n = recorder.Frames;
+                int n = recorder.Frames - 1;
                 Raise(s => s.FrameRecorded(n));
             }
             if (sequenceCapture && frame.Timestamp - lastSequenceFrame >= sequenceLapse)

@@ -36,5 +36,32 @@ namespace CSharpTests
             }
             Directory.Delete(dir, true);
         }
+
+        [Fact]
+        public void SequenceSavedAsAviLoadsBackTheSameFrames()
+        {
+            string file = Path.Combine(Path.GetTempPath(), "seq" + Guid.NewGuid().ToString("N") + ".avi");
+            using (Form form = new Form())
+            {
+                AxCalreviaDCAM ax = new AxCalreviaDCAM();
+                form.Controls.Add(ax);
+                Ui.Show(form);
+                int completed = -1, loaded = 0;
+                ax.CaptureCompleted += (s, e) => completed = e.frames;
+                ax.FrameLoaded += (s, e) => loaded++;
+                ax.StartSequenceCapture(3);
+                for (int i = 0; i < 4; i++) ax.Grab();
+                Assert.Equal(3, completed);
+                Assert.Equal(3, ax.GetSequenceFrameCount());
+                int[] pixels = { ax.GetSequencePixel(0, 5, 6), ax.GetSequencePixel(2, 5, 6) };
+                Assert.NotEqual(pixels[0], pixels[1]);
+                ax.SaveSequence(file);
+                ax.LoadSequence(file);
+                Assert.Equal(3, loaded);
+                Assert.Equal(3, ax.GetSequenceFrameCount());
+                Assert.Equal(pixels, new[] { ax.GetSequencePixel(0, 5, 6), ax.GetSequencePixel(2, 5, 6) });
+            }
+            File.Delete(file);
+        }
     }
 }
