@@ -15,7 +15,7 @@ namespace CyveZo
     {
         private readonly string path;
         private readonly bool mjpeg;
-        private readonly long quality;
+        private readonly int quality;
         private readonly float fps;
         private readonly List<int[]> index = new List<int[]>();
         private BinaryWriter avi;
@@ -28,7 +28,7 @@ namespace CyveZo
         {
             this.path = path;
             this.mjpeg = mjpeg;
-            this.quality = quality > 0 ? quality : 75;
+            this.quality = quality;
             this.fps = fps;
             string ext = Path.GetExtension(path).ToLowerInvariant();
             if (ext == ".avi") avi = new BinaryWriter(new FileStream(path, FileMode.Create, FileAccess.Write));
@@ -81,10 +81,11 @@ namespace CyveZo
                 }
         }
 
-        public byte[] Jpeg(Frame f)
+        /// <summary>The frame as a JPEG file's bytes, at quality percent (0: 75).</summary>
+        public static byte[] Jpeg(Frame f, int quality)
         {
             EncoderParameters p = new EncoderParameters(1);
-            p.Param[0] = new EncoderParameter(System.Drawing.Imaging.Encoder.Quality, quality);
+            p.Param[0] = new EncoderParameter(System.Drawing.Imaging.Encoder.Quality, (long)(quality > 0 ? quality : 75));
             ImageCodecInfo codec = Array.Find(ImageCodecInfo.GetImageEncoders(), c => c.FormatID == ImageFormat.Jpeg.Guid);
             using (Bitmap b = ToBitmap(f))
             using (MemoryStream ms = new MemoryStream())
@@ -99,14 +100,14 @@ namespace CyveZo
             if (avi == null)
             {
                 string file = Numbered(path, Frames);
-                if (Format(path) == ImageFormat.Jpeg) File.WriteAllBytes(file, Jpeg(f));
+                if (Format(path) == ImageFormat.Jpeg) File.WriteAllBytes(file, Jpeg(f, quality));
                 else using (Bitmap b = ToBitmap(f)) b.Save(file, Format(path));
                 Frames++;
                 return;
             }
             if (Frames == 0) WriteHeaders(f);
             byte[] data;
-            if (mjpeg) data = Jpeg(f);
+            if (mjpeg) data = Jpeg(f, quality);
             else
             {
                 byte[] dib = CalreviaDCAM.PackedDib(f);
@@ -324,7 +325,7 @@ namespace CyveZo
         {
             ImageFormat format = Recorder.Format(filepath);
             if (format == null) throw new ArgumentException("Unknown image type " + filepath);
-            if (format == ImageFormat.Jpeg) File.WriteAllBytes(filepath, new Recorder(filepath, true, compression, rate).Jpeg(frame));
+            if (format == ImageFormat.Jpeg) File.WriteAllBytes(filepath, Recorder.Jpeg(frame, compression));
             else using (Bitmap b = Recorder.ToBitmap(frame)) b.Save(filepath, format);
         }
 
@@ -349,7 +350,7 @@ namespace CyveZo
 
         public void CreateSequence(int frames)
         {
-            foreach (Frame f in sequence) Frame.FreeLow(f.Data - MaxRow, MaxRow * (SensorHeight + 2));
+            foreach (Frame f in sequence) f.Free();
             sequence.Clear();
             sequenceWanted = frames;
         }

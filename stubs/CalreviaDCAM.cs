@@ -16,6 +16,8 @@ namespace CyveZo
     {
         public IntPtr Data;
         public int Width, Height, Bpp;
+        private IntPtr block;
+        private int blockSize;
         public double Timestamp;
 
         public int Stride { get { return Width * Bpp; } }
@@ -74,16 +76,17 @@ namespace CyveZo
             throw new OutOfMemoryException("No memory below 2 GiB for a frame");
         }
 
-        public static void FreeLow(IntPtr p, int size)
+        public void Free()
         {
-            munmap(p, (UIntPtr)(uint)size);
+            munmap(block, (UIntPtr)(uint)blockSize);
         }
 
         /// <summary>A frame with a spare row before and after it, rows up to maxRow bytes.</summary>
         public static Frame Create(int width, int height, int bpp, int maxRow, int maxHeight)
         {
-            Frame f = new Frame { Width = width, Height = height, Bpp = bpp };
-            f.Data = AllocLow(maxRow * (maxHeight + 2)) + maxRow;
+            Frame f = new Frame { Width = width, Height = height, Bpp = bpp, blockSize = maxRow * (maxHeight + 2) };
+            f.block = AllocLow(f.blockSize);
+            f.Data = f.block + maxRow;
             return f;
         }
     }
@@ -122,7 +125,7 @@ namespace CyveZo
 
         protected override void Dispose(bool disposing)
         {
-            if (disposing) { timer.Dispose(); Frame.FreeLow(frame.Data - MaxRow, MaxRow * (SensorHeight + 2)); }
+            if (disposing) { timer.Dispose(); frame.Free(); }
             base.Dispose(disposing);
         }
 

@@ -15,9 +15,7 @@ namespace CSharpTests
             Directory.CreateDirectory(dir);
             using (Form form = new Form())
             {
-                AxCalreviaDCAM ax = new AxCalreviaDCAM();
-                form.Controls.Add(ax);
-                Ui.Show(form);
+                AxCalreviaDCAM ax = Ui.Attached(form);
                 int recorded = 0, completed = -1;
                 ax.FrameRecorded += (s, e) => recorded++;
                 ax.CaptureCompleted += (s, e) => completed = e.frames;
@@ -43,9 +41,7 @@ namespace CSharpTests
             string file = Path.Combine(Path.GetTempPath(), "seq" + Guid.NewGuid().ToString("N") + ".avi");
             using (Form form = new Form())
             {
-                AxCalreviaDCAM ax = new AxCalreviaDCAM();
-                form.Controls.Add(ax);
-                Ui.Show(form);
+                AxCalreviaDCAM ax = Ui.Attached(form);
                 int completed = -1, loaded = 0;
                 ax.CaptureCompleted += (s, e) => completed = e.frames;
                 ax.FrameLoaded += (s, e) => loaded++;

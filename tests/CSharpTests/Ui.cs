@@ -29,6 +29,15 @@ namespace CSharpTests
             return form;
         }
 
+        /// <summary>A wrapper attached to the camera stand-in on a shown form.</summary>
+        public static AxCyveZo.AxCalreviaDCAM Attached(Form form)
+        {
+            AxCyveZo.AxCalreviaDCAM ax = new AxCyveZo.AxCalreviaDCAM();
+            form.Controls.Add(ax);
+            Show(form);
+            return ax;
+        }
+
         /// <summary>Sends a mouse event to the hosted camera control, at a point of the control.</summary>
         public static void Mouse(Control host, string kind, int x, int y)
         {

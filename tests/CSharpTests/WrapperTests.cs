@@ -55,9 +55,7 @@ namespace CSharpTests
         {
             using (Form form = new Form())
             {
-                AxCalreviaDCAM ax = new AxCalreviaDCAM { Size = new Size(320, 240) };
-                form.Controls.Add(ax);
-                Ui.Show(form);
+                AxCalreviaDCAM ax = Ui.Attached(form);
                 int frames = 0;
                 ax.FrameAcquired += (s, e) => frames++;
                 ax.Grab();
@@ -78,9 +76,7 @@ namespace CSharpTests
         {
             using (Form form = new Form())
             {
-                AxCalreviaDCAM ax = new AxCalreviaDCAM();
-                form.Controls.Add(ax);
-                Ui.Show(form);
+                AxCalreviaDCAM ax = Ui.Attached(form);
                 Assert.True(ax.GetFeatureCapability("Shutter", "Absolute"));
                 ax.SetFeatureControl("Shutter", "Absolute", true);
                 Assert.True(ax.GetFeatureMin("Shutter") > 0);
