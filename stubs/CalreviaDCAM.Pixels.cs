@@ -134,11 +134,8 @@ namespace CyveZo
             for (int y = 0; y < f.Height; y++)
             {
                 int row = bitsAt + (f.Height - 1 - y) * stride;
-                for (int x = 0; x < f.Width; x++)
-                {
-                    if (f.Bpp == 3) Marshal.Copy(f.At(x, y), b, row + x * 3, 3);
-                    else b[row + x] = (byte)(f.Bpp == 2 ? f.Get(x, y, 0) >> 8 : f.Get(x, y, 0));
-                }
+                if (f.Bpp == 3) Marshal.Copy(f.At(0, y), b, row, f.Stride);
+                else for (int x = 0; x < f.Width; x++) b[row + x] = (byte)(f.Bpp == 2 ? f.Get(x, y, 0) >> 8 : f.Get(x, y, 0));
             }
             return b;
         }

@@ -95,13 +95,18 @@ namespace CyveZo
             }
         }
 
+        /// <summary>The frame as an image file of the type that the path's extension names.</summary>
+        public static void SaveImage(Frame f, string file, int quality)
+        {
+            if (Format(file) == ImageFormat.Jpeg) File.WriteAllBytes(file, Jpeg(f, quality));
+            else using (Bitmap b = ToBitmap(f)) b.Save(file, Format(file));
+        }
+
         public void Add(Frame f)
         {
             if (avi == null)
             {
-                string file = Numbered(path, Frames);
-                if (Format(path) == ImageFormat.Jpeg) File.WriteAllBytes(file, Jpeg(f, quality));
-                else using (Bitmap b = ToBitmap(f)) b.Save(file, Format(path));
+                SaveImage(f, Numbered(path, Frames), quality);
                 Frames++;
                 return;
             }
@@ -323,10 +328,8 @@ namespace CyveZo
 
         public void SaveImage(string filepath, int compression)
         {
-            ImageFormat format = Recorder.Format(filepath);
-            if (format == null) throw new ArgumentException("Unknown image type " + filepath);
-            if (format == ImageFormat.Jpeg) File.WriteAllBytes(filepath, Recorder.Jpeg(frame, compression));
-            else using (Bitmap b = Recorder.ToBitmap(frame)) b.Save(filepath, format);
+            if (Recorder.Format(filepath) == null) throw new ArgumentException("Unknown image type " + filepath);
+            Recorder.SaveImage(frame, filepath, compression);
         }
 
         public void LoadImage(string filepath)
