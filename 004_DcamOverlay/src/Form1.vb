@@ -33,11 +33,11 @@ Partial Public Class Form1
         AxCalreviaDCAM1.OverlayEllipse(300 + ym, 200 - xm, 340 + ym, 180 - xm, 0)
         xm = xm + 1
         ' The overlays move one pixel right per frame. When xm reaches SizeX - 200 they return to
-        ' the left edge and move down 10 pixels.
-        If xm = AxCalreviaDCAM1.SizeX - 200 Then
+        ' the left edge and move down 10 pixels, and back to the top once ym reaches SizeY.
+        If xm >= AxCalreviaDCAM1.SizeX - 200 Then
             xm = 0
             ym = ym + 10
-            If ym = AxCalreviaDCAM1.SizeY Then
+            If ym >= AxCalreviaDCAM1.SizeY Then
                 xm = 0
                 ym = 0
             End If

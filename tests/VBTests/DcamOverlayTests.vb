@@ -21,18 +21,28 @@ Public Class DcamOverlayTests
                 Next
             Next
 
-            Dim before As Integer = TextX(ax)
+            Dim before As Integer = TextAt(ax, "X1")
             ax.Grab()
-            Assert.Equal(before + 1, TextX(ax))
+            Assert.Equal(before + 1, TextAt(ax, "X1"))
             ax.Grab()
-            Assert.Equal(before + 2, TextX(ax))
+            Assert.Equal(before + 2, TextAt(ax, "X1"))
             Assert.Single(Ui.OverlayTexts(ax))
+
+            ' A smaller picture whose height is no multiple of ten: the overlays still come back
+            ' to the top left, after one row of ten pixels a frame.
+            ax.SizeX = 201
+            ax.SizeY = 65
+            For i As Integer = 1 To 8
+                ax.Grab()
+            Next
+            Assert.Equal(0, TextAt(ax, "X1"))
+            Assert.Equal(0, TextAt(ax, "Y1"))
         End Using
     End Sub
 
-    Private Function TextX(ByVal ax As Control) As Integer
+    Private Function TextAt(ByVal ax As Control, ByVal coordinate As String) As Integer
         For Each item As Object In Ui.OverlayItems(ax)
-            If item.GetType().GetField("Text").GetValue(item) IsNot Nothing Then Return CInt(item.GetType().GetField("X1").GetValue(item))
+            If item.GetType().GetField("Text").GetValue(item) IsNot Nothing Then Return CInt(item.GetType().GetField(coordinate).GetValue(item))
         Next
         Return -1
     End Function
