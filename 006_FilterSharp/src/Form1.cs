@@ -126,7 +126,7 @@ namespace FilterSharp
 		private unsafe void axCalreviaDCAM1_FrameAcquiredX(object sender, System.EventArgs e)
 		{
 			int bx, bwidth, mval;
-			short y; byte* p; byte* pxb;
+			short y, x0, y0; byte* p; byte* pxb;
 			int xsize, bpp, offset, moff; ushort* p16; ushort* p16xb;
 
 			if (bSelected)
@@ -134,9 +134,12 @@ namespace FilterSharp
 				// get ROI
 				xsize = axCalreviaDCAM1.SizeX;
 				bpp = axCalreviaDCAM1.GetBytesPerPixel ();
+				// The filter reads the pixel one row up and one to the left, so the region starts
+				// at row 1 and column 1 of the image.
+				x0 = Math.Max(mx0, (short)1); y0 = Math.Max(my0, (short)1);
 				// If the drag went left or up these come out negative, and the loops then run zero
 				// times.
-				bx = (short)(mx - mx0); bwidth = (short)(my - my0);
+				bx = (short)(mx - x0); bwidth = (short)(my - y0);
 
 				// filter
 				if (bpp == 1 || bpp == 3)
@@ -145,7 +148,7 @@ namespace FilterSharp
 					xsize = xsize * bpp;
 					for (y = 0; y < bwidth; y++)
 					{	// 8bit image
-						p = (byte*)(void*)(int)axCalreviaDCAM1.GetImagePointer(mx0, (short)(my0 + y));
+						p = (byte*)(void*)(int)axCalreviaDCAM1.GetImagePointer(x0, (short)(y0 + y));
 						pxb = p + bx;
 						// Works in place from left to right, so p + 1 is still unfiltered, but the
 						// row above was already filtered on the previous pass.
@@ -165,11 +168,11 @@ namespace FilterSharp
 					bx = (short)(bx * bpp / 2); xsize = xsize * bpp / 2;
 					offset = axCalreviaDCAM1.BitShift;
 					// Added to each 16-bit difference as the mid-level; with BitShift 0 it is
-					// 32767.
-					moff = 32767 << offset;
+					// 32767, and it halves for each bit that the picture is shifted up when shown.
+					moff = 32767 >> offset;
 					for (y = 0; y < bwidth; y++)
 					{	// 16bit image
-						p16 = (ushort*)(void*)(int)axCalreviaDCAM1.GetImagePointer(mx0, (short)(my0 + y));
+						p16 = (ushort*)(void*)(int)axCalreviaDCAM1.GetImagePointer(x0, (short)(y0 + y));
 						p16xb = p16 + bx;
 						for (; p16 < p16xb; p16++)
 						{
