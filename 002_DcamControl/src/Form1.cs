@@ -389,7 +389,8 @@ namespace DcamControl
 
 				InitializeRates();
 			}
-				catch {
+				catch (Exception ex) {
+				MessageBox.Show(ex.Message);
 			}
 		}
 
@@ -452,10 +453,11 @@ namespace DcamControl
 				trackGain.Value = axCalreviaDCAM1.Gain;
 
 				// Acquisition starts last, after every list and slider is set. If any earlier call
-				// throws, the empty catch skips the remaining setup and acquisition.
+				// throws, the catch shows why and skips the remaining setup and acquisition.
 				axCalreviaDCAM1.Acquire = true;
 			}
-				catch {
+				catch (Exception ex) {
+				MessageBox.Show(ex.Message);
 			}
 		}
 
