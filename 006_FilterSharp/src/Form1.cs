@@ -134,12 +134,12 @@ namespace FilterSharp
 				// get ROI
 				xsize = axCalreviaDCAM1.SizeX;
 				bpp = axCalreviaDCAM1.GetBytesPerPixel ();
-				// The filter reads the pixel one row up and one to the left, so the region starts
-				// at row 1 and column 1 of the image.
+				// The filter reads the pixel one row up and one to the left, and the one to the
+				// right, so the region lies within columns 1 to SizeX - 2 and rows 1 to SizeY - 1.
 				x0 = Math.Max(mx0, (short)1); y0 = Math.Max(my0, (short)1);
 				// If the drag went left or up these come out negative, and the loops then run zero
 				// times.
-				bx = (short)(mx - x0); bwidth = (short)(my - y0);
+				bx = (short)(Math.Min(mx, xsize - 1) - x0); bwidth = (short)(Math.Min(my, axCalreviaDCAM1.SizeY) - y0);
 
 				// filter
 				if (bpp == 1 || bpp == 3)

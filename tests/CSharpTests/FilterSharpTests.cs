@@ -12,6 +12,7 @@ namespace CSharpTests
         [InlineData(0, 0, 100, 80)]
         [InlineData(1, 4, 100, 80)]
         [InlineData(0, 0, 0, 0)]
+        [InlineData(0, 0, 620, 470)]
         public void DragSelectsARegionThatIsFilteredInPlaceEachFrame(int mode, int shift, int x0, int y0)
         {
             using (Form form = Ui.Show(new FilterSharp.Form1()))
@@ -29,18 +30,20 @@ namespace CSharpTests
 
                 // The raw frame, read before the program's handler filters it.
                 int[,] raw = null;
-                ax.RawFrameAcquired += (s, e) => raw = (int[,])ax.GetImageWindow(0, 0, (short)(x0 + 34), (short)(y0 + 23));
+                short w = (short)Math.Min(x0 + 34, 640), h = (short)Math.Min(y0 + 23, 480);
+                ax.RawFrameAcquired += (s, e) => raw = (int[,])ax.GetImageWindow(0, 0, w, h);
                 ax.Grab();
-                int[,] done = (int[,])ax.GetImageWindow(0, 0, (short)(x0 + 34), (short)(y0 + 23));
+                int[,] done = (int[,])ax.GetImageWindow(0, 0, w, h);
                 // Mid-grey as shown: the 16-bit mid-level shifted down by BitShift.
                 int mid = mode == 0 ? 127 : 32767 >> shift, wrap = mode == 0 ? 256 : 65536;
                 // Left to right, top to bottom: right neighbour minus the pixel up and left, which
                 // the row above has already replaced. The first row and column of the picture have
-                // no pixel up and left, and stay as they are.
-                for (int y = 0; y < y0 + 23; y++)
-                    for (int x = 0; x < x0 + 34; x++)
+                // no pixel up and left, nor the last column one to the right: they stay as they
+                // are, as does what a drag past the edge goes over.
+                for (int y = 0; y < h; y++)
+                    for (int x = 0; x < w; x++)
                     {
-                        if (x >= Math.Max(x0, 1) && x < x0 + 30 && y >= Math.Max(y0, 1) && y < y0 + 20)
+                        if (x >= Math.Max(x0, 1) && x < Math.Min(x0 + 30, 639) && y >= Math.Max(y0, 1) && y < y0 + 20)
                             raw[x, y] = ((raw[x + 1, y] - raw[x - 1, y - 1] + mid) % wrap + wrap) % wrap;
                         Assert.Equal(raw[x, y], done[x, y]);
                     }
