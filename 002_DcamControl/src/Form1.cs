@@ -641,6 +641,8 @@ namespace DcamControl
 		//
 		private void axCalreviaDCAM1_MouseMoveEvent(object sender, AxCyveZo._ICalreviaDCAMEvents_MouseMoveEvent e)
 		{
+			// A drag out of the view reports points off the picture, which have no level.
+			if (e.x < 0 || e.y < 0 || e.x >= axCalreviaDCAM1.SizeX || e.y >= axCalreviaDCAM1.SizeY) return;
 			int pixelVal = axCalreviaDCAM1.GetPixel(e.x, e.y);
 			string xstr = string.Format("{0}", e.x);
 			string ystr = string.Format("{0}", e.y);

@@ -91,6 +91,10 @@ namespace CSharpTests
                 Assert.Equal("40", Ui.Field<Label>(form, "xBox").Text);
                 Assert.Equal("60", Ui.Field<Label>(form, "yBox").Text);
                 Assert.Equal(ax.GetPixel(40, 60).ToString(), Ui.Field<Label>(form, "pixelBox").Text);
+
+                // A drag out of the view, past the picture's left edge: the cursor stays as it was.
+                Ui.Mouse(ax, "MouseMove", -20, 40);
+                Assert.Equal("40", Ui.Field<Label>(form, "xBox").Text);
             }
         }
     }
