@@ -111,7 +111,7 @@ namespace DcamControl
 			this.axCalreviaDCAM1.Size = new System.Drawing.Size(384, 288);
 			this.axCalreviaDCAM1.TabIndex = 0;
 			this.axCalreviaDCAM1.MouseMoveEvent += new AxCyveZo._ICalreviaDCAMEvents_MouseMoveEventHandler(this.axCalreviaDCAM1_MouseMoveEvent);
-			this.axCalreviaDCAM1.FrameAcquired += new System.EventHandler(this.axCalreviaDCAM1_FrameAcquiredX);
+			this.axCalreviaDCAM1.FrameAcquired += new System.EventHandler(this.axCalreviaDCAM1_FrameAcquired);
 			// 
 			// comboCamera
 			// 
@@ -548,7 +548,7 @@ namespace DcamControl
 		// カメラ画像取り込み関数
 		// 取り込みごとにグリッドの画素値表示を更新する
 		//
-		private void axCalreviaDCAM1_FrameAcquiredX(object sender, System.EventArgs e)
+		private void axCalreviaDCAM1_FrameAcquired(object sender, System.EventArgs e)
 		{
 			int scrollX = axCalreviaDCAM1.ScrollX;
 			int scrollY = axCalreviaDCAM1.ScrollY;

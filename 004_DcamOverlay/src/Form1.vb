@@ -12,7 +12,7 @@ Partial Public Class Form1
     Private Time2 As Double
     Private iCount As Integer
 
-    Private Sub AxCalreviaDCAM1_FrameAcquiredX(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxCalreviaDCAM1.FrameAcquired
+    Private Sub AxCalreviaDCAM1_FrameAcquired(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxCalreviaDCAM1.FrameAcquired
         Dim iX As Integer
         Dim iY As Integer
         Dim oImage As System.Array = AxCalreviaDCAM1.GetImageWindow(100, 50, 12, 12)

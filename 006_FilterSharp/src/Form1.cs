@@ -66,7 +66,7 @@ namespace FilterSharp
 			this.axCalreviaDCAM1.Size = new System.Drawing.Size(640, 480);
 			this.axCalreviaDCAM1.TabIndex = 0;
 			this.axCalreviaDCAM1.MouseDownEvent += new AxCyveZo._ICalreviaDCAMEvents_MouseDownEventHandler(this.axCalreviaDCAM1_MouseDownEvent);
-			this.axCalreviaDCAM1.FrameAcquired += new System.EventHandler(this.axCalreviaDCAM1_FrameAcquiredX);
+			this.axCalreviaDCAM1.FrameAcquired += new System.EventHandler(this.axCalreviaDCAM1_FrameAcquired);
 			this.axCalreviaDCAM1.MouseMoveEvent += new AxCyveZo._ICalreviaDCAMEvents_MouseMoveEventHandler(this.axCalreviaDCAM1_MouseMoveEvent);
 			this.axCalreviaDCAM1.MouseUpEvent += new AxCyveZo._ICalreviaDCAMEvents_MouseUpEventHandler(this.axCalreviaDCAM1_MouseUpEvent);
 			this.axCalreviaDCAM1.MouseDblClick += new AxCyveZo._ICalreviaDCAMEvents_MouseDblClickEventHandler(this.axCalreviaDCAM1_MouseDblClick);
@@ -123,7 +123,7 @@ namespace FilterSharp
 			axCalreviaDCAM1.Display = false;
 		}
 
-		private unsafe void axCalreviaDCAM1_FrameAcquiredX(object sender, System.EventArgs e)
+		private unsafe void axCalreviaDCAM1_FrameAcquired(object sender, System.EventArgs e)
 		{
 			int bx, bwidth, mval;
 			short y, x0, y0; byte* p; byte* pxb;
