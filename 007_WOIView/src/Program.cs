@@ -14,22 +14,20 @@ namespace WOIView
             Application.EnableVisualStyles();
             // Must precede creating any form; otherwise Windows Forms throws.
             Application.SetCompatibleTextRenderingDefault(false);
-            Application.Run((Form)new Form1());
+            Application.Run(new Form1());
             // Runs only after the main window closes and Run returns.
             com.ms.vjsharp.util.Utilities.cleanupAfterMainReturns();
         }
 
         [com.ms.vjsharp.cor.JavaFlags(4227077)]
         [com.ms.vjsharp.cor.JavaThrownExceptions("1;java/lang/CloneNotSupportedException;")]
-        public virtual object MemberwiseClone()
+        public new virtual object MemberwiseClone()
         {
-            com.ms.vjsharp.lang.ObjectImpl.clone((object)this);
-            object o = (object)base.MemberwiseClone();
-return o;
+            com.ms.vjsharp.lang.ObjectImpl.clone(this);
+            return base.MemberwiseClone();
         }
 
         [com.ms.vjsharp.cor.JavaFlags(4227073)]
-        public override String ToString() {string t = com.ms.vjsharp.lang.ObjectImpl.jloToString((object)this);
-return t;}
+        public override String ToString() { return com.ms.vjsharp.lang.ObjectImpl.jloToString(this); }
     }
 }
