@@ -399,10 +399,7 @@ namespace DcamControl
 		//
 		private void SetSliders()
 		{
-			string gainstr;
-			int gain = axCalreviaDCAM1.Gain;
-			gainstr = string.Format("{0}", gain);
-			gainBox.Text = gainstr;
+			gainBox.Text = string.Format("{0}", axCalreviaDCAM1.Gain);
 		}
 
 		//
@@ -420,9 +417,7 @@ namespace DcamControl
 				// modes before the rest of setup runs.
 				comboCamera.SelectedIndex = 0;
 
-				bool flag = axCalreviaDCAM1.GetFeatureCapability("Shutter", "Absolute");
-
-				if (flag) {
+				if (axCalreviaDCAM1.GetFeatureCapability("Shutter", "Absolute")) {
 					m_bAbs = true;
 					// Absolute control is enabled before InitializeModes, so the rate handler
 					// reads the absolute shutter range. Checking the box also triggers
@@ -495,10 +490,9 @@ namespace DcamControl
 		//
 		private void comboRate_SelectedIndexChanged(object sender, System.EventArgs e)
 		{
-			int index = comboRate.SelectedIndex;
 			// Items hold the values returned by GetRateList. Unboxing with (float) succeeds only
 			// if they are boxed floats.
-			axCalreviaDCAM1.Rate = (float)comboRate.Items[index];
+			axCalreviaDCAM1.Rate = (float)comboRate.Items[comboRate.SelectedIndex];
 
 			// 絶対値経由の制御
 			if (m_bAbs) {
@@ -508,8 +502,7 @@ namespace DcamControl
 				float min = axCalreviaDCAM1.GetFeatureMin("Shutter");
 				float max = axCalreviaDCAM1.GetFeatureMax("Shutter");
 				float shutterFeat = axCalreviaDCAM1.GetFeature("Shutter");
-				string shutstr = string.Format("{0:F5}", shutterFeat);
-				shutterBox.Text = shutstr;
+				shutterBox.Text = string.Format("{0:F5}", shutterFeat);
 
 				// トラックバーは線形制御なので、対数スケールの絶対値を線形スケールに変換する
 				int trackMax = 32000;
@@ -523,9 +516,9 @@ namespace DcamControl
 				// slider.
 				float p = (max - min) / trackMax;
 				double m, b;
-				m = Math.Log10((double)(max / min)) / (max - min);
-				b = Math.Log10((double)min) - min * m;
-				float feat = (float)((Math.Log10((double)shutterFeat) - b) / m);
+				m = Math.Log10(max / min) / (max - min);
+				b = Math.Log10(min) - min * m;
+				float feat = (float)((Math.Log10(shutterFeat) - b) / m);
 				int trackVal = (int)((feat - min) / p);
 				trackShutter.Value = trackVal;
 			}
@@ -535,8 +528,7 @@ namespace DcamControl
 				trackShutter.Minimum = axCalreviaDCAM1.GetShutterMin();
 				trackShutter.Maximum = axCalreviaDCAM1.GetShutterMax();
 				trackShutter.Value = axCalreviaDCAM1.Shutter;
-				string shutstr = string.Format("{0}", trackShutter.Value);
-				shutterBox.Text = shutstr;
+				shutterBox.Text = string.Format("{0}", trackShutter.Value);
 			}
 
 			trackGain.Minimum = axCalreviaDCAM1.GetGainMin();
@@ -608,8 +600,8 @@ namespace DcamControl
 
 				// シャッタ値が線形目盛りにならないので対数に変換
 				double m, b;
-				m = Math.Log10((double)(max / min)) / (max - min);
-				b = Math.Log10((double)min) - min * m;
+				m = Math.Log10(max / min) / (max - min);
+				b = Math.Log10(min) - min * m;
 
 				// 指数に変換してからFeature値として書き込む
 				float f = (float)Math.Pow(10, m*feat + b);
@@ -632,8 +624,7 @@ namespace DcamControl
 		{
 			int gain = trackGain.Value;
 			axCalreviaDCAM1.Gain = gain;
-			string str = string.Format("{0}", gain);
-			gainBox.Text = str;
+			gainBox.Text = string.Format("{0}", gain);
 		}
 
 		//
@@ -643,13 +634,9 @@ namespace DcamControl
 		{
 			// A drag out of the view reports points off the picture, which have no level.
 			if (e.x < 0 || e.y < 0 || e.x >= axCalreviaDCAM1.SizeX || e.y >= axCalreviaDCAM1.SizeY) return;
-			int pixelVal = axCalreviaDCAM1.GetPixel(e.x, e.y);
-			string xstr = string.Format("{0}", e.x);
-			string ystr = string.Format("{0}", e.y);
-			string pixelstr = string.Format("{0}", pixelVal);
-			xBox.Text = xstr;
-			yBox.Text = ystr;
-			pixelBox.Text = pixelstr;
+			xBox.Text = string.Format("{0}", e.x);
+			yBox.Text = string.Format("{0}", e.y);
+			pixelBox.Text = string.Format("{0}", axCalreviaDCAM1.GetPixel(e.x, e.y));
 		}
 
 		//
