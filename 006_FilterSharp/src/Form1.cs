@@ -125,7 +125,7 @@ namespace FilterSharp
 
 		private unsafe void axCalreviaDCAM1_FrameAcquired(object sender, System.EventArgs e)
 		{
-			int bx, bwidth, mval;
+			int bx, bheight, mval;
 			short y, x0, y0; byte* p; byte* pxb;
 			int xsize, bpp, offset, moff; ushort* p16; ushort* p16xb;
 
@@ -139,16 +139,16 @@ namespace FilterSharp
 				x0 = Math.Max(mx0, (short)1); y0 = Math.Max(my0, (short)1);
 				// If the drag went left or up these come out negative, and the loops then run zero
 				// times.
-				bx = (short)(Math.Min(mx, xsize - 1) - x0); bwidth = (short)(Math.Min(my, axCalreviaDCAM1.SizeY) - y0);
+				bx = Math.Min(mx, xsize - 1) - x0; bheight = Math.Min(my, axCalreviaDCAM1.SizeY) - y0;
 
 				// filter
 				if (bpp == 1 || bpp == 3)
 				{
-					bx = (short)(bx * bpp);
+					bx = bx * bpp;
 					xsize = xsize * bpp;
-					for (y = 0; y < bwidth; y++)
+					for (y = 0; y < bheight; y++)
 					{	// 8bit image
-						p = (byte*)(void*)(int)axCalreviaDCAM1.GetImagePointer(x0, (short)(y0 + y));
+						p = (byte*)(int)axCalreviaDCAM1.GetImagePointer(x0, (short)(y0 + y));
 						pxb = p + bx;
 						// Works in place from left to right, so p + 1 is still unfiltered, but the
 						// row above was already filtered on the previous pass.
@@ -165,14 +165,14 @@ namespace FilterSharp
 				}
 				else
 				{
-					bx = (short)(bx * bpp / 2); xsize = xsize * bpp / 2;
+					bx = bx * bpp / 2; xsize = xsize * bpp / 2;
 					offset = axCalreviaDCAM1.BitShift;
 					// Added to each 16-bit difference as the mid-level; with BitShift 0 it is
 					// 32767, and it halves for each bit that the picture is shifted up when shown.
 					moff = 32767 >> offset;
-					for (y = 0; y < bwidth; y++)
+					for (y = 0; y < bheight; y++)
 					{	// 16bit image
-						p16 = (ushort*)(void*)(int)axCalreviaDCAM1.GetImagePointer(x0, (short)(y0 + y));
+						p16 = (ushort*)(int)axCalreviaDCAM1.GetImagePointer(x0, (short)(y0 + y));
 						p16xb = p16 + bx;
 						for (; p16 < p16xb; p16++)
 						{
